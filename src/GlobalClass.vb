@@ -45,7 +45,7 @@ Class GlobalClass
     Friend Shared Function UpdateRegistry() As Boolean
         Dim sID As SystemIDClass = Nothing
         Try
-            sID = New SystemIDClass(GlobalVariables.Product_Code)
+            sID = New SystemIDClass(GlobalVariables.ProductCode)
             GlobalVariables.System_ID = sID.GetSystemID
             GlobalVariables.HardDrive_ID = sID.HrdDriveID
             GlobalVariables.Processor_ID = sID.GetProcessorID

@@ -11,6 +11,9 @@ Partial Public Class frmMain
 
     Public Sub New()
         InitializeComponent()
+        save = New SaveFileDialog
+        showProcess = New frmProcessing
+        ILst = New List(Of ListViewItem)
     End Sub
 
 #Region "big code"
@@ -377,6 +380,8 @@ Partial Public Class frmMain
             stopProcess = False
             ' Extraction runs on its own thread while ShowDialog blocks here. The dialog returns
             ' only when the worker closes it.
+            ' The worker invokes on showProcess, so its window must exist before the thread starts.
+            Dim processHandle As IntPtr = showProcess.Handle
             Dim mainProcessThread As New Threading.Thread(AddressOf contactInformaition)
             mainProcessThread.Start()
             showProcess.ShowDialog()

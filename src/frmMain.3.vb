@@ -104,7 +104,6 @@ Partial Public Class frmMain
 
 
     End Sub
-    Delegate Sub invokeTreeView(ByVal trView As TreeView, ByVal ctn As CTreeNode, ByVal mapi_folder As Microsoft.Office.Interop.Outlook.MAPIFolder, ByVal i As Integer)
 
     ''' <summary>
     ''' The folder walk runs on the UI thread, because SearchFolders adds nodes to the tree.

@@ -107,6 +107,44 @@ Partial Public Class frmMain
 
     End Sub
 
+    ''' <summary>
+    ''' A phone number: digits, with spaces, dashes, slashes and brackets between them, and an
+    ''' optional leading + or (.
+    ''' </summary>
+    Private pattern As String = "\+?\(?\d[\d\-\/\(\) ]{4,}\d"
+
+    Private Function IsValidNumber(ByVal number As String) As Boolean
+        Return Regex.Replace(number, "\D", "").Length >= numberDigitCount
+    End Function
+
+    ''' <summary>
+    ''' Scans the Body of every item in the node's folder. An item that fails is skipped.
+    ''' </summary>
+    Private Sub ProcessNumbers(ByVal tn As CTreeNode)
+        Dim fldr As Microsoft.Office.Interop.Outlook.MAPIFolder = OutlookNameSpace.GetFolderFromID(tn.Name)
+        For i As Integer = 1 To fldr.Items.Count
+            If ExitState = True Or StopState = True Then Exit For
+            Try
+                DoScan(fldr.Items.Item(i).Body)
+            Catch ex As Exception
+            End Try
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Runs on the UI thread, as AddItemlists does for contacts.
+    ''' </summary>
+    Public Sub addPstLsts(ByVal lstView As Object, ByVal lst As Object)
+        If lstView.InvokeRequired Then
+            Dim i As New addPstLst(AddressOf addPstLsts)
+            Invoke(i, New Object() {lstView, lst})
+        Else
+            lstView.Items.AddRange(lst.ToArray())
+            lstView.Items(lstView.Items.Count - 1).EnsureVisible()
+            lblCounter.Text = lstView.Items.Count
+        End If
+    End Sub
+
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
     End Sub
@@ -660,6 +698,7 @@ Do you want to Activate it now ?", MsgBoxStyle.YesNo) Then
         frmLogIn = New loginForm
         frmLogIn.ShowDialog()
         loadProfile()
+        UpdateRegistry()
         Dim t As Thread = New Thread(New ThreadStart(
         Sub()
             source = GetLicenseSetTrial(loginID)

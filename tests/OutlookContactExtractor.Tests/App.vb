@@ -12,23 +12,26 @@ Friend Class App
     Implements IDisposable
 
     Friend Shared ReadOnly SampleDir As String = Path.GetFullPath(Path.Combine(AppContext.BaseDirectory, "../../../../../stubs/sample"))
+    Friend Const Contacts As Integer = 600, Mails As Integer = 600
     Friend ReadOnly Main As frmMain
     Friend ReadOnly Messages As New List(Of String)
     Private ReadOnly Answers As New Queue(Of Action(Of Form))
-    Private WithEvents Ticker As New Windows.Forms.Timer With {.Interval = 20}
+    Private ReadOnly Watcher As Thread
+    Private stopped As Boolean
     Private lastDialog As Form
+    Friend OnProgress As Action(Of Form)
 
     ''' <summary>
-    ''' The default store: the sample's, with 600 more contacts and 600 more mails, so that a Stop
-    ''' lands while a run is still going.
+    ''' The default store: the sample's, with more contacts and mails, so that a Stop lands while
+    ''' a run is still going.
     ''' </summary>
     Shared Sub New()
         Dim store = Path.Combine(Path.GetTempPath(), "TestOutlook.txt")
         Dim lines = File.ReadAllLines(Path.Combine(SampleDir, "Outlook.txt")).ToList()
         lines.Add("[Contacts]")
-        lines.AddRange(Enumerable.Range(1, 600).Select(Function(i) "FullName=Person " & i & vbTab & "CompanyName=Bulk"))
+        lines.AddRange(Enumerable.Range(1, Contacts).Select(Function(i) "FullName=Person " & i & vbTab & "CompanyName=Bulk"))
         lines.Add("[Inbox/Bulk]")
-        lines.AddRange(Enumerable.Range(1, 600).Select(Function(i) "Subject=Bulk" & vbTab & "Body=Call 0300 " & (100000 + i)))
+        lines.AddRange(Enumerable.Range(1, Mails).Select(Function(i) "Subject=Bulk" & vbTab & "Body=Call 0300 " & (100000 + i)))
         File.WriteAllLines(store, lines)
         Environment.SetEnvironmentVariable("OUTLOOK_STORE", store)
     End Sub
@@ -38,8 +41,9 @@ Friend Class App
         loginID = ""
         DeviceIDinLM = ""
         Answer(If(loginAnswers.Length > 0, loginAnswers, {Login("user@example.com")}))
-        Ticker.Start()
         Main = New frmMain()
+        Watcher = New Thread(AddressOf Watch) With {.IsBackground = True}
+        Watcher.Start()
         Main.Show()
         ' The licence check runs in the background; its last step follows DeviceIDinLM.
         WaitFor(Function() DeviceIDinLM <> "")
@@ -71,10 +75,6 @@ Friend Class App
                End Sub
     End Function
 
-    ''' <summary>Leaves the dialog to close by itself.</summary>
-    Friend Shared ReadOnly Wait As Action(Of Form) = Sub(f)
-                                                     End Sub
-
     Friend Shared Function Field(obj As Object, name As String) As Object
         Dim t = obj.GetType()
         While t.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance) Is Nothing
@@ -105,22 +105,50 @@ Friend Class App
         End While
     End Sub
 
-    Private Sub Ticker_Tick(sender As Object, e As EventArgs) Handles Ticker.Tick
+    ''' <summary>
+    ''' Looks for a new dialog every 10 ms from its own thread: a timer on the UI thread would wait
+    ''' behind the worker threads' calls.
+    ''' </summary>
+    Private Sub Watch()
+        While Not stopped
+            Thread.Sleep(10)
+            Try
+                Answer()
+            Catch ex As InvalidOperationException
+            End Try
+        End While
+    End Sub
+
+    Private Sub Answer()
         Dim top = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
         If top Is Nothing OrElse top Is lastDialog Then Return
         lastDialog = top
+        ' A file dialog shows the same form each time: once hidden, it counts as new.
+        RemoveHandler top.VisibleChanged, AddressOf Dialog_VisibleChanged
+        AddHandler top.VisibleChanged, AddressOf Dialog_VisibleChanged
+        ' The progress dialog closes by itself, unless the test has something to do with it.
+        If TypeOf top Is frmProcessing Then
+            If OnProgress IsNot Nothing Then top.BeginInvoke(OnProgress, top)
+            OnProgress = Nothing
+            Return
+        End If
         If top.GetType().Name = "MessageBoxForm" Then Messages.Add(CStr(Field(top, "msgbox_text")))
         If Answers.Count = 0 Then
             Messages.Add("unanswered: " & top.Text)
-            top.DialogResult = DialogResult.Cancel
+            top.BeginInvoke(Reply(DialogResult.Cancel), top)
         Else
             ' Posted, so that a dialog that the answer opens gets its own answers.
             top.BeginInvoke(Answers.Dequeue(), top)
         End If
     End Sub
 
+    Private Sub Dialog_VisibleChanged(sender As Object, e As EventArgs)
+        If sender Is lastDialog AndAlso Not CType(sender, Form).Visible Then lastDialog = Nothing
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
-        Ticker.Dispose()
+        stopped = True
+        Watcher.Join()
         Main.Dispose()
     End Sub
 End Class

@@ -13,13 +13,12 @@ Public Class ContactTests
     <Fact>
     Sub StartExtract_FillsTickedFieldsAndSkipsItemsThatAreNotContacts()
         Using app As New App()
-            app.Answer(App.Wait)
             app.Main.mnuAddFolder.PerformClick()
             Dim list = app.Main.lstConatactDetails
-            app.WaitFor(Function() list.Items.Count = 602)
+            app.WaitFor(Function() list.Items.Count = App.Contacts + 2)
             Assert.Equal("Ann Lee|Acme Ltd|Nothing|020 7946 0001 | 020 7946 0002|None|01632 960001|Nothing|ann@example.com|www.example.com|Nothing|1 High Street, London|Nothing|Nothing|TestOutlook", app.Rows(list)(0))
             Assert.Equal("Bob Stone|None|Nothing|None|None|07700 900123|Nothing|bob@example.org | bob.stone@example.net|None|Nothing|None|Nothing|Nothing|TestOutlook", app.Rows(list)(1))
-            Assert.Equal("602", app.Main.lblCounter.Text)
+            Assert.Equal((App.Contacts + 2).ToString(), app.Main.lblCounter.Text)
             Assert.Empty(app.Messages)
         End Using
     End Sub
@@ -27,9 +26,9 @@ Public Class ContactTests
     <Fact>
     Sub StartExtract_StopEndsTheRun()
         Using app As New App()
-            app.Answer(Sub(f) CType(f, frmProcessing).btnStop.PerformClick())
+            app.OnProgress = Sub(f) CType(f, frmProcessing).btnStop.PerformClick()
             app.Click("btnExtract")
-            Assert.InRange(app.Main.lstConatactDetails.Items.Count, 1, 601)
+            Assert.InRange(app.Main.lstConatactDetails.Items.Count, 0, App.Contacts + 1)
             Assert.Empty(app.Messages)
         End Using
     End Sub

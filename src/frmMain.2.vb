@@ -375,13 +375,13 @@ Partial Public Class frmMain
                 End If
             End If
 
+            ' The worker invokes on showProcess, so its window must exist before the thread starts.
+            Dim processHandle As IntPtr = showProcess.Handle
             ' Must be reset before the thread starts, or a stop left from the last run would end
             ' this one at once.
             stopProcess = False
             ' Extraction runs on its own thread while ShowDialog blocks here. The dialog returns
             ' only when the worker closes it.
-            ' The worker invokes on showProcess, so its window must exist before the thread starts.
-            Dim processHandle As IntPtr = showProcess.Handle
             Dim mainProcessThread As New Threading.Thread(AddressOf contactInformaition)
             mainProcessThread.Start()
             showProcess.ShowDialog()

@@ -72,7 +72,7 @@ Partial Public Class frmMain
     Dim frmLogIn As loginForm
 
 
-    Dim source As String
+    Dim source As String = ""
 
     ''' <summary>
     ''' Private and Nothing until assigned, so only code inside this class can reach it.

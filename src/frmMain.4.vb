@@ -132,17 +132,11 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' Runs on the UI thread, as AddItemlists does for contacts.
+    ''' Adds the numbers on the UI thread, as AddItemlists does for contacts. DoScan makes a new
+    ''' list for each batch, so the clearing there does no harm.
     ''' </summary>
     Public Sub addPstLsts(ByVal lstView As Object, ByVal lst As Object)
-        If lstView.InvokeRequired Then
-            Dim i As New addPstLst(AddressOf addPstLsts)
-            Invoke(i, New Object() {lstView, lst})
-        Else
-            lstView.Items.AddRange(lst.ToArray())
-            lstView.Items(lstView.Items.Count - 1).EnsureVisible()
-            lblCounter.Text = lstView.Items.Count
-        End If
+        AddItemlists(lstView, lst)
     End Sub
 
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load

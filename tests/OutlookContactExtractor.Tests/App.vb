@@ -113,13 +113,13 @@ Friend Class App
         While Not stopped
             Thread.Sleep(10)
             Try
-                Answer()
+                AnswerTop()
             Catch ex As InvalidOperationException
             End Try
         End While
     End Sub
 
-    Private Sub Answer()
+    Private Sub AnswerTop()
         Dim top = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
         If top Is Nothing OrElse top Is lastDialog Then Return
         lastDialog = top

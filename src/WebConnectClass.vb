@@ -23,7 +23,7 @@ Class WebConnectClass
 
             End Using
         Catch ex As Exception
-            Dim cx As String = "{" & """".ToString + "status" & """".ToString + ":" & """".ToString + "FAILED" & """".ToString + "," & """".ToString + "data" & """".ToString + ":" & """".ToString + ex.ToString & """".ToString + "}"
+            Dim cx As String = "{" & """".ToString + "status" & """".ToString + ":" & """".ToString + "FAILED" & """".ToString + "," & """".ToString + "data" & """".ToString + ":" & JsonConvert.ToString(ex.ToString) + "}"
             Return cx
         End Try
 

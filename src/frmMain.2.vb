@@ -131,7 +131,7 @@ Partial Public Class frmMain
                     End If
                 End If
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message, "File could not be added", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Finally
                 ' Always clears the busy flag, even after a failure.
                 IsBusy = False
@@ -171,6 +171,8 @@ Partial Public Class frmMain
                 ' The name column is hidden only once all three name parts are unticked.
                 lstConatactDetails.Columns(0).Width = 0
             End If
+        Else
+            lstConatactDetails.Columns(0).Width = 120
         End If
     End Sub
 
@@ -180,6 +182,8 @@ Partial Public Class frmMain
             If chkFirstName.Checked = False And chkLastName.Checked = False Then
                 lstConatactDetails.Columns(0).Width = 0
             End If
+        Else
+            lstConatactDetails.Columns(0).Width = 120
         End If
     End Sub
 
@@ -190,6 +194,8 @@ Partial Public Class frmMain
             If chkFirstName.Checked = False And chkMiddleName.Checked = False Then
                 lstConatactDetails.Columns(0).Width = 0
             End If
+        Else
+            lstConatactDetails.Columns(0).Width = 120
         End If
     End Sub
 
@@ -360,15 +366,17 @@ Partial Public Class frmMain
                 MsgBox("You haven't check any item from check list")
                 Exit Sub
             End If
-            ' Rows from the previous run are offered for saving and then cleared whichever button
-            ' is pressed. MsgBoxResult and DialogResult share the values for Yes and No, so the
-            ' comparison holds.
+            ' Rows from the previous run are offered for saving and then cleared; when Yes saves
+            ' nothing, they are kept and no extraction starts. MsgBoxResult and DialogResult share
+            ' the values for Yes and No, so the comparison holds.
             If lstConatactDetails.Items.Count > 0 Then
 
                 Dim msgres As DialogResult
                 msgres = MsgBox("Do You Want Save Extracted List", MsgBoxStyle.YesNo)
                 If msgres = DialogResult.Yes Then
+                    save.FileName = ""
                     saveMethod()
+                    If save.FileName = "" Then Exit Sub
                     lstConatactDetails.Items.Clear()
                 ElseIf msgres = DialogResult.No Then
                     lstConatactDetails.Items.Clear()
@@ -390,7 +398,7 @@ Partial Public Class frmMain
                 System.Windows.Forms.Application.DoEvents()
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -504,7 +512,7 @@ Partial Public Class frmMain
 
 
         Catch ex As Exception
-
+            releaseObjects()
             ' Closing must run on the thread that owns the dialog, so the close is marshalled when
             ' called from the worker.
             If showProcess.InvokeRequired Then
@@ -524,6 +532,7 @@ Partial Public Class frmMain
             showProcess.progressProcess.Invoke(New MethodInvoker(AddressOf setProcess))
             addToList(Folder_Contacts)
         Catch ex As Exception
+            releaseObjects()
             If showProcess.InvokeRequired Then
                 showProcess.Invoke(New MethodInvoker(AddressOf closeProcess))
             Else
@@ -624,12 +633,14 @@ Partial Public Class frmMain
 
                         If chkFirstName.Checked = True Then
                             fullName = Item.FirstName + " "
-                        ElseIf chkMiddleName.Checked = True Then
+                        End If
+                        If chkMiddleName.Checked = True Then
 
                             fullName += Item.MiddleName + " "
-                        ElseIf chkLastName.Checked = True Then
+                        End If
+                        If chkLastName.Checked = True Then
                             fullName += Item.LastName
-                        Else
+                        ElseIf chkFirstName.Checked = False And chkMiddleName.Checked = False Then
                             fullName = "Nothing"
                         End If
 

@@ -58,8 +58,8 @@ Partial Public Class frmMain
                 ILst(ILst.Count - 1).SubItems.Add(webSite)
                 ILst(ILst.Count - 1).SubItems.Add(imAddress)
                 ILst(ILst.Count - 1).SubItems.Add(addressBusiness)
-                ILst(ILst.Count - 1).SubItems.Add(addressHome)
-                ILst(ILst.Count - 1).SubItems.Add(addressOthers)
+                ILst(ILst.Count - 1).SubItems.Add(homeAddress)
+                ILst(ILst.Count - 1).SubItems.Add(othersAddress)
                 ILst(ILst.Count - 1).SubItems.Add(proFile)
 
                 ' Contacts are buffered in ILst and pushed to the ListView in batches of 500, so
@@ -134,10 +134,13 @@ Partial Public Class frmMain
                     tn.Nodes.Add(ctn)
                 Next
             End If
-            ' tn2.Name must hold an EntryID, because each folder is looked up again by it. Any
-            ' exception ends the walk of this branch without notice.
+            ' tn2.Name must hold an EntryID, because each folder is looked up again by it. A
+            ' folder that can't be looked up is skipped, and its siblings are still walked.
             For Each tn2 In tn.Nodes
-                SearchFolders(OutlookNameSpace.GetFolderFromID(tn2.Name), tn2)
+                Try
+                    SearchFolders(OutlookNameSpace.GetFolderFromID(tn2.Name), tn2)
+                Catch ex As System.Exception
+                End Try
             Next
         Catch ex As System.Exception
         End Try

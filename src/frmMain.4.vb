@@ -31,7 +31,8 @@ Partial Public Class frmMain
         Try
             Dim myitems As New List(Of ListViewItem)
             If (SearchDuplicates = False) Then
-                For f = 0 To nTotal
+                ' The While below moves f on to the next batch, so Next leaves it as it is.
+                For f = 0 To nTotal - 1 Step 0
                     If (ExitState = True Or StopState = True) Then
                         Exit For
                     End If
@@ -68,7 +69,8 @@ Partial Public Class frmMain
                 Next
 
             ElseIf (SearchDuplicates = True) Then
-                For f = 0 To nTotal
+                ' The While below moves f on to the next batch, so Next leaves it as it is.
+                For f = 0 To nTotal - 1 Step 0
                     If (ExitState = True Or StopState = True) Then
                         Exit For
                     End If
@@ -188,7 +190,10 @@ Partial Public Class frmMain
         If NumberslistView.Items.Count > 0 Then
             Dim answer As DialogResult = MessageBox.Show("Do you want to save extracted Phone Numbers?", "Save Phone Numbers", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
             If answer = DialogResult.Yes Then
+                ' The list is kept, and no scan starts, when nothing was saved.
+                save.FileName = ""
                 btnPSTSave.PerformClick()
+                If save.FileName = "" Then Exit Sub
                 NumberslistView.Items.Clear()
             ElseIf answer = DialogResult.No Then
                 NumberslistView.Items.Clear()
@@ -734,7 +739,8 @@ Do you want to Activate it now ?", MsgBoxStyle.YesNo) Then
         t.Start()
     End Sub
     Private Sub MainForm_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        If logInShown Then
+        ' A close that the other FormClosing handler has cancelled stays cancelled.
+        If logInShown Or e.Cancel Then
             Exit Sub
         End If
         If MessageBox.Show("Do you want to close application ?", "Exit Application", MessageBoxButtons.YesNo) = DialogResult.Yes Then

@@ -20,6 +20,10 @@ Public Class ContactTests
             Assert.Equal("Bob Stone|None|Nothing|None|None|07700 900123|Nothing|bob@example.org | bob.stone@example.net|None|Nothing|None|Nothing|Nothing|TestOutlook", app.Rows(list)(1))
             Assert.Equal((App.Contacts + 2).ToString(), app.Main.lblCounter.Text)
             Assert.Empty(app.Messages)
+            app.Find(Of CheckBox)("chkMiddleName").Checked = False
+            app.Answer(App.Reply(DialogResult.No))
+            app.Main.mnuAddFolder.PerformClick()
+            Assert.StartsWith("Ann Lee|", app.Rows(list)(0))
         End Using
     End Sub
 

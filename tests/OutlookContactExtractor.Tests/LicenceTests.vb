@@ -15,6 +15,20 @@ Public Class LicenceTests
     End Sub
 
     <Fact>
+    Sub Start_ServerDown_LeavesUnregistered_WithTheErrorAsDeviceID()
+        Dim server = ServerName
+        ServerName = "localhost:1"
+        Try
+            Using app As New App()
+                Assert.Contains("System.Net.WebException", DeviceIDinLM)
+                Assert.False(IsRegistered)
+            End Using
+        Finally
+            ServerName = server
+        End Try
+    End Sub
+
+    <Fact>
     Sub Activate_EmptyKeyGivesTheMessage_AndTheStandInRefusesAKey()
         Registry.CurrentUser.CreateSubKey(KeyPath).Close()
         Using app As New App()
@@ -47,6 +61,16 @@ Public Class LicenceTests
         Assert.Equal("ABCD-1234", ed.Decrypt(key.GetValue("Act_Code")))
         Assert.Equal("HD-42", ed.Decrypt(key.GetValue("HDID")))
         Registry.CurrentUser.DeleteSubKeyTree("software\" & super_category)
+    End Sub
+
+    <Fact>
+    Sub Close_AnsweredNo_KeepsTheWindowOpen_AfterOnePrompt()
+        Using app As New App()
+            app.Answer(App.Reply(DialogResult.No))
+            app.Main.Close()
+            Assert.Equal({"Do You Want to quit"}, app.Messages)
+            Assert.True(app.Main.Visible)
+        End Using
     End Sub
 
     <Fact>

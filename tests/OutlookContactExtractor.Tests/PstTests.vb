@@ -61,6 +61,23 @@ Public Class PstTests
     End Sub
 
     <Fact>
+    Sub Scan_KeepsEveryNumberPastABatchOf750_InBothModes()
+        Using app As New App()
+            Dim text = String.Join(", ", Enumerable.Range(1, 800).Select(Function(i) "0400 " & (200000 + i)))
+            Dim scan = GetType(frmMain).GetMethod("DoScan", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            scan.Invoke(app.Main, {text})
+            Assert.Equal(800, Numbers(app).Distinct().Count())
+            SearchDuplicates = True
+            Try
+                scan.Invoke(app.Main, {text})
+            Finally
+                SearchDuplicates = False
+            End Try
+            Assert.Equal(1600, Numbers(app).Count)
+        End Using
+    End Sub
+
+    <Fact>
     Sub StartPst_StopEndsTheScan()
         Using app As New App()
             AddArchive(app)

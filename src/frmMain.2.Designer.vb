@@ -6,8 +6,8 @@ Partial Class frmMain
     Private WithEvents btnSelect As System.Windows.Forms.Button
     Private WithEvents btnPST As System.Windows.Forms.Button
     Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
-    Friend WithEvents btnCanse As System.Windows.Forms.Button
-    Friend WithEvents btnSve As System.Windows.Forms.Button
+    Friend WithEvents btnCancel As System.Windows.Forms.Button
+    Friend WithEvents btnSave As System.Windows.Forms.Button
     Friend WithEvents chkHomeNum As System.Windows.Forms.CheckBox
     Friend WithEvents chkBusinessNum As System.Windows.Forms.CheckBox
     Friend WithEvents chkAllNum As System.Windows.Forms.CheckBox
@@ -18,7 +18,7 @@ Partial Class frmMain
     Friend WithEvents Label24 As System.Windows.Forms.Label
     Friend WithEvents Panel39 As System.Windows.Forms.Panel
     Private WithEvents panel2 As System.Windows.Forms.Panel
-    Friend WithEvents lstConatactDetails As System.Windows.Forms.ListView
+    Friend WithEvents lstContactDetails As System.Windows.Forms.ListView
     Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader3 As System.Windows.Forms.ColumnHeader

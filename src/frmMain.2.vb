@@ -169,10 +169,10 @@ Partial Public Class frmMain
             chkFullName.Checked = False
             If chkMiddleName.Checked = False And chkLastName.Checked = False Then
                 ' The name column is hidden only once all three name parts are unticked.
-                lstConatactDetails.Columns(0).Width = 0
+                lstContactDetails.Columns(0).Width = 0
             End If
         Else
-            lstConatactDetails.Columns(0).Width = 120
+            lstContactDetails.Columns(0).Width = 120
         End If
     End Sub
 
@@ -180,10 +180,10 @@ Partial Public Class frmMain
         If chkMiddleName.Checked = False Then
             chkFullName.Checked = False
             If chkFirstName.Checked = False And chkLastName.Checked = False Then
-                lstConatactDetails.Columns(0).Width = 0
+                lstContactDetails.Columns(0).Width = 0
             End If
         Else
-            lstConatactDetails.Columns(0).Width = 120
+            lstContactDetails.Columns(0).Width = 120
         End If
     End Sub
 
@@ -192,10 +192,10 @@ Partial Public Class frmMain
             chkFullName.Checked = False
 
             If chkFirstName.Checked = False And chkMiddleName.Checked = False Then
-                lstConatactDetails.Columns(0).Width = 0
+                lstContactDetails.Columns(0).Width = 0
             End If
         Else
-            lstConatactDetails.Columns(0).Width = 120
+            lstContactDetails.Columns(0).Width = 120
         End If
     End Sub
 
@@ -206,17 +206,17 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub chkCompany_CheckedChanged(sender As Object, e As EventArgs) Handles chkCompany.CheckedChanged
         If chkCompany.Checked = True Then
-            lstConatactDetails.Columns(1).Width = 120
+            lstContactDetails.Columns(1).Width = 120
         Else
-            lstConatactDetails.Columns(1).Width = 0
+            lstContactDetails.Columns(1).Width = 0
         End If
     End Sub
 
     Private Sub chkJobtitle_CheckedChanged(sender As Object, e As EventArgs) Handles chkJobtitle.CheckedChanged
         If chkJobtitle.Checked = True Then
-            lstConatactDetails.Columns(2).Width = 120
+            lstContactDetails.Columns(2).Width = 120
         Else
-            lstConatactDetails.Columns(2).Width = 0
+            lstContactDetails.Columns(2).Width = 0
         End If
     End Sub
 
@@ -241,9 +241,9 @@ Partial Public Class frmMain
     Private Sub chkBsnsPhone_CheckedChanged(sender As Object, e As EventArgs) Handles chkBsnsPhone.CheckedChanged
         Try
             If chkBsnsPhone.Checked = True Then
-                lstConatactDetails.Columns(3).Width = 120
+                lstContactDetails.Columns(3).Width = 120
             Else
-                lstConatactDetails.Columns(3).Width = 0
+                lstContactDetails.Columns(3).Width = 0
             End If
         Catch ex As Exception
 
@@ -253,9 +253,9 @@ Partial Public Class frmMain
     Private Sub chkBsnsFax_CheckedChanged(sender As Object, e As EventArgs) Handles chkBsnsFax.CheckedChanged
         Try
             If chkBsnsFax.Checked = True Then
-                lstConatactDetails.Columns(4).Width = 120
+                lstContactDetails.Columns(4).Width = 120
             Else
-                lstConatactDetails.Columns(4).Width = 0
+                lstContactDetails.Columns(4).Width = 0
             End If
         Catch ex As Exception
 
@@ -265,9 +265,9 @@ Partial Public Class frmMain
     Private Sub chkHomePhone_CheckedChanged(sender As Object, e As EventArgs) Handles chkHomePhone.CheckedChanged
         Try
             If chkHomePhone.Checked = True Then
-                lstConatactDetails.Columns(5).Width = 120
+                lstContactDetails.Columns(5).Width = 120
             Else
-                lstConatactDetails.Columns(5).Width = 0
+                lstContactDetails.Columns(5).Width = 0
             End If
         Catch ex As Exception
 
@@ -277,9 +277,9 @@ Partial Public Class frmMain
     Private Sub chkHomeFax_CheckedChanged(sender As Object, e As EventArgs) Handles chkHomeFax.CheckedChanged
         Try
             If chkHomeFax.Checked = True Then
-                lstConatactDetails.Columns(6).Width = 120
+                lstContactDetails.Columns(6).Width = 120
             Else
-                lstConatactDetails.Columns(6).Width = 0
+                lstContactDetails.Columns(6).Width = 0
             End If
         Catch ex As Exception
 
@@ -289,9 +289,9 @@ Partial Public Class frmMain
     Private Sub chkEmail_CheckedChanged(sender As Object, e As EventArgs) Handles chkEmail.CheckedChanged
         Try
             If chkEmail.Checked = True Then
-                lstConatactDetails.Columns(7).Width = 120
+                lstContactDetails.Columns(7).Width = 120
             Else
-                lstConatactDetails.Columns(7).Width = 0
+                lstContactDetails.Columns(7).Width = 0
             End If
         Catch ex As Exception
 
@@ -301,9 +301,9 @@ Partial Public Class frmMain
     Private Sub chkWeb_CheckedChanged(sender As Object, e As EventArgs) Handles chkWeb.CheckedChanged
         Try
             If chkWeb.Checked = True Then
-                lstConatactDetails.Columns(8).Width = 120
+                lstContactDetails.Columns(8).Width = 120
             Else
-                lstConatactDetails.Columns(8).Width = 0
+                lstContactDetails.Columns(8).Width = 0
             End If
         Catch ex As Exception
 
@@ -312,33 +312,33 @@ Partial Public Class frmMain
 
     Private Sub chkIm_CheckedChanged(sender As Object, e As EventArgs) Handles chkIm.CheckedChanged
         If chkIm.Checked = True Then
-            lstConatactDetails.Columns(9).Width = 120
+            lstContactDetails.Columns(9).Width = 120
         Else
-            lstConatactDetails.Columns(9).Width = 0
+            lstContactDetails.Columns(9).Width = 0
         End If
     End Sub
 
     Private Sub chkBusiness_CheckedChanged(sender As Object, e As EventArgs) Handles chkBusiness.CheckedChanged
         If chkBusiness.Checked = True Then
-            lstConatactDetails.Columns(10).Width = 120
+            lstContactDetails.Columns(10).Width = 120
         Else
-            lstConatactDetails.Columns(10).Width = 0
+            lstContactDetails.Columns(10).Width = 0
         End If
     End Sub
 
     Private Sub chkHome_CheckedChanged(sender As Object, e As EventArgs) Handles chkHome.CheckedChanged
         If chkHome.Checked = True Then
-            lstConatactDetails.Columns(11).Width = 120
+            lstContactDetails.Columns(11).Width = 120
         Else
-            lstConatactDetails.Columns(11).Width = 0
+            lstContactDetails.Columns(11).Width = 0
         End If
     End Sub
 
     Private Sub chkOther_CheckedChanged(sender As Object, e As EventArgs) Handles chkOther.CheckedChanged
         If chkOther.Checked = True Then
-            lstConatactDetails.Columns(12).Width = 120
+            lstContactDetails.Columns(12).Width = 120
         Else
-            lstConatactDetails.Columns(12).Width = 0
+            lstContactDetails.Columns(12).Width = 0
         End If
     End Sub
 
@@ -369,7 +369,7 @@ Partial Public Class frmMain
             ' Rows from the previous run are offered for saving and then cleared; when Yes saves
             ' nothing, they are kept and no extraction starts. MsgBoxResult and DialogResult share
             ' the values for Yes and No, so the comparison holds.
-            If lstConatactDetails.Items.Count > 0 Then
+            If lstContactDetails.Items.Count > 0 Then
 
                 Dim msgres As DialogResult
                 msgres = MsgBox("Do You Want Save Extracted List", MsgBoxStyle.YesNo)
@@ -377,9 +377,9 @@ Partial Public Class frmMain
                     save.FileName = ""
                     saveMethod()
                     If save.FileName = "" Then Exit Sub
-                    lstConatactDetails.Items.Clear()
+                    lstContactDetails.Items.Clear()
                 ElseIf msgres = DialogResult.No Then
-                    lstConatactDetails.Items.Clear()
+                    lstContactDetails.Items.Clear()
                 End If
             End If
 
@@ -390,7 +390,7 @@ Partial Public Class frmMain
             stopProcess = False
             ' Extraction runs on its own thread while ShowDialog blocks here. The dialog returns
             ' only when the worker closes it.
-            Dim mainProcessThread As New Threading.Thread(AddressOf contactInformaition)
+            Dim mainProcessThread As New Threading.Thread(AddressOf contactInformation)
             mainProcessThread.Start()
             showProcess.ShowDialog()
 
@@ -451,13 +451,13 @@ Partial Public Class frmMain
 
         If chkAllNum.Checked = True Then
 
-            For i = 0 To lstConatactDetails.Items.Count - 1
+            For i = 0 To lstContactDetails.Items.Count - 1
 
-                sw.Write(lstConatactDetails.Items(i).SubItems(0).Text + ", ")
-                sw.Write(lstConatactDetails.Items(i).SubItems(3).Text + ", ")
-                sw.Write(lstConatactDetails.Items(i).SubItems(4).Text + ", ")
-                sw.Write(lstConatactDetails.Items(i).SubItems(5).Text + ", ")
-                sw.Write(lstConatactDetails.Items(i).SubItems(6).Text)
+                sw.Write(lstContactDetails.Items(i).SubItems(0).Text + ", ")
+                sw.Write(lstContactDetails.Items(i).SubItems(3).Text + ", ")
+                sw.Write(lstContactDetails.Items(i).SubItems(4).Text + ", ")
+                sw.Write(lstContactDetails.Items(i).SubItems(5).Text + ", ")
+                sw.Write(lstContactDetails.Items(i).SubItems(6).Text)
                 sw.WriteLine()
 
             Next
@@ -465,11 +465,11 @@ Partial Public Class frmMain
 
         If chkBusinessNum.Checked = True Then
 
-            For i = 0 To lstConatactDetails.Items.Count - 1
+            For i = 0 To lstContactDetails.Items.Count - 1
 
-                If lstConatactDetails.Items(i).SubItems(3).Text <> "None" And lstConatactDetails.Items(i).SubItems(3).Text <> "Nothing" Then
-                    sw.Write(lstConatactDetails.Items(i).SubItems(0).Text + ", ")
-                    sw.Write(lstConatactDetails.Items(i).SubItems(3).Text + ", ")
+                If lstContactDetails.Items(i).SubItems(3).Text <> "None" And lstContactDetails.Items(i).SubItems(3).Text <> "Nothing" Then
+                    sw.Write(lstContactDetails.Items(i).SubItems(0).Text + ", ")
+                    sw.Write(lstContactDetails.Items(i).SubItems(3).Text + ", ")
 
                     sw.WriteLine()
                 End If
@@ -478,10 +478,10 @@ Partial Public Class frmMain
 
         If chkHomeNum.Checked = True Then
 
-            For i = 0 To lstConatactDetails.Items.Count - 1
-                If lstConatactDetails.Items(i).SubItems(5).Text <> "None" And lstConatactDetails.Items(i).SubItems(5).Text <> "Nothing" Then
-                    sw.Write(lstConatactDetails.Items(i).SubItems(0).Text + ", ")
-                    sw.Write(lstConatactDetails.Items(i).SubItems(5).Text + ", ")
+            For i = 0 To lstContactDetails.Items.Count - 1
+                If lstContactDetails.Items(i).SubItems(5).Text <> "None" And lstContactDetails.Items(i).SubItems(5).Text <> "Nothing" Then
+                    sw.Write(lstContactDetails.Items(i).SubItems(0).Text + ", ")
+                    sw.Write(lstContactDetails.Items(i).SubItems(5).Text + ", ")
 
                     sw.WriteLine()
                 End If
@@ -499,7 +499,7 @@ Partial Public Class frmMain
     ''' only the default Contacts folder. Every exit path closes showProcess, because the UI thread
     ''' is blocked in ShowDialog until that happens.
     ''' </summary>
-    Private Sub contactInformaition()
+    Private Sub contactInformation()
 
         Try
 
@@ -583,15 +583,15 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' progess is late-bound, so InvokeRequired and Value resolve at runtime. When called from the
-    ''' worker, Invoke blocks until the UI thread has applied the value.
+    ''' progressBar is late-bound, so InvokeRequired and Value resolve at runtime. When called from
+    ''' the worker, Invoke blocks until the UI thread has applied the value.
     ''' </summary>
-    Public Sub updateProgress(progess As Object, i As Integer)
-        If progess.InvokeRequired Then
+    Public Sub updateProgress(progressBar As Object, i As Integer)
+        If progressBar.InvokeRequired Then
             Dim updateProg As New updateProgres(AddressOf updateProgress)
-            Invoke(updateProg, New Object() {progess, i})
+            Invoke(updateProg, New Object() {progressBar, i})
         Else
-            progess.Value = i
+            progressBar.Value = i
         End If
     End Sub
 
@@ -707,12 +707,12 @@ Partial Public Class frmMain
                         businessPhone = "Nothing"
                     End If
                     If chkBsnsFax.Checked = True Then
-                        businessPhax = Item.BusinessFaxNumber
-                        If businessPhax = Nothing Then
-                            businessPhax = "None"
+                        businessFax = Item.BusinessFaxNumber
+                        If businessFax = Nothing Then
+                            businessFax = "None"
                         End If
                     Else
-                        businessPhax = "Nothing"
+                        businessFax = "Nothing"
                     End If
                     ' Same joining as the business numbers: home, second home, then mobile.
                     If chkHomePhone.Checked = True Then
@@ -746,12 +746,12 @@ Partial Public Class frmMain
                         homePhoneNum = "Nothing"
                     End If
                     If chkHomeFax.Checked = True Then
-                        homePhax = Item.HomeFaxNumber
-                        If homePhax = Nothing Then
-                            homePhax = "None"
+                        homeFax = Item.HomeFaxNumber
+                        If homeFax = Nothing Then
+                            homeFax = "None"
                         End If
                     Else
-                        homePhax = "Nothing"
+                        homeFax = "Nothing"
                     End If
 
                     ' Same joining for the three e-mail slots, in order 1, 2, 3.
@@ -827,7 +827,7 @@ Partial Public Class frmMain
                     End If
                     ' The argument order must match the column indexes used by the checkbox
                     ' handlers (0 name through 12 other address). The profile name goes last.
-                    AddItems(lstConatactDetails, fullName, company, jobTitle, businessPhone, businessPhax, homePhoneNum, homePhax _
+                    AddItems(lstContactDetails, fullName, company, jobTitle, businessPhone, businessFax, homePhoneNum, homeFax _
                        , webEmail, webSite, webimAddress, addressBusiness, addressHome, addressOthers, Folder_Contacts.Session.CurrentProfileName)
 
                     ' Resets the per-contact fields so values cannot carry over to the next
@@ -841,7 +841,7 @@ Partial Public Class frmMain
             Next
 
             If ILst.Count < 500 Then
-                AddItemlists(lstConatactDetails, ILst)
+                AddItemlists(lstContactDetails, ILst)
             End If
         Catch ex As Exception
             If showProcess.InvokeRequired Then

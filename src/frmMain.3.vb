@@ -27,7 +27,7 @@ Partial Public Class frmMain
         company = Nothing
         jobTitle = Nothing
         businessPhone = Nothing
-        businessPhax = Nothing
+        businessFax = Nothing
         homePhoneNum = Nothing
         webEmail = Nothing
         addressBusiness = Nothing
@@ -35,7 +35,7 @@ Partial Public Class frmMain
         addressOthers = Nothing
     End Sub
 
-    Public Sub AddItems(ByVal lst As Object, ByVal fullName As String, ByVal company As String, ByVal jobtitle As String, ByVal businessPhone As String, ByVal businessPhax As String, ByVal homePhoneNum As String, ByVal homePhax As String,
+    Public Sub AddItems(ByVal lst As Object, ByVal fullName As String, ByVal company As String, ByVal jobtitle As String, ByVal businessPhone As String, ByVal businessFax As String, ByVal homePhoneNum As String, ByVal homeFax As String,
      ByVal webEmail As String, ByVal webSite As String, imAddress As String, ByVal addressBusiness As String, ByVal homeAddress As String,
      ByVal othersAddress As String, ByVal proFile As String)
 
@@ -43,7 +43,7 @@ Partial Public Class frmMain
         ' parameter order.
         If lst.InvokeRequired Then
             Dim i As New AddItem(AddressOf AddItems)
-            Invoke(i, New Object() {lst, fullName, company, jobtitle, businessPhone, businessPhax, homePhoneNum, homePhax, webEmail, webSite, imAddress, addressBusiness,
+            Invoke(i, New Object() {lst, fullName, company, jobtitle, businessPhone, businessFax, homePhoneNum, homeFax, webEmail, webSite, imAddress, addressBusiness,
             homeAddress, othersAddress, proFile})
         Else
             Try
@@ -51,9 +51,9 @@ Partial Public Class frmMain
                 ILst(ILst.Count - 1).SubItems.Add(company)
                 ILst(ILst.Count - 1).SubItems.Add(jobtitle)
                 ILst(ILst.Count - 1).SubItems.Add(businessPhone)
-                ILst(ILst.Count - 1).SubItems.Add(businessPhax)
+                ILst(ILst.Count - 1).SubItems.Add(businessFax)
                 ILst(ILst.Count - 1).SubItems.Add(homePhoneNum)
-                ILst(ILst.Count - 1).SubItems.Add(homePhax)
+                ILst(ILst.Count - 1).SubItems.Add(homeFax)
                 ILst(ILst.Count - 1).SubItems.Add(webEmail)
                 ILst(ILst.Count - 1).SubItems.Add(webSite)
                 ILst(ILst.Count - 1).SubItems.Add(imAddress)
@@ -147,24 +147,24 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub tlbSave_Click(sender As Object, e As System.EventArgs) Handles tlbSave.Click
-        If lstConatactDetails.Items.Count > 0 Then
+        If lstContactDetails.Items.Count > 0 Then
             Panel4.Visible = True
         Else
             MessageBox.Show("Contact List is empty", "Save")
         End If
     End Sub
 
-    Private Sub btnSve_Click(sender As Object, e As EventArgs) Handles btnSve.Click
+    Private Sub btnSve_Click(sender As Object, e As EventArgs) Handles btnSave.Click
         saveMethod()
     End Sub
 
-    Private Sub btnCanse_Click(sender As Object, e As EventArgs) Handles btnCanse.Click
+    Private Sub btnCanse_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
         Panel4.Visible = False
     End Sub
 
     Private Sub tlbRemoveSelected_Click(sender As Object, e As EventArgs) Handles tlbRemoveSelected.Click
 
-        For Each itm As ListViewItem In lstConatactDetails.SelectedItems
+        For Each itm As ListViewItem In lstContactDetails.SelectedItems
             itm.Remove()
         Next
     End Sub
@@ -172,7 +172,7 @@ Partial Public Class frmMain
     Private Sub tlbEmptyList_Click(sender As Object, e As EventArgs) Handles tlbEmptyList.Click
         Dim drk As DialogResult = MessageBox.Show("Do you want to clear list?", "Clear", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         If drk = DialogResult.Yes Then
-            lstConatactDetails.Items.Clear()
+            lstContactDetails.Items.Clear()
             lblCounter.Text = 0
         End If
     End Sub

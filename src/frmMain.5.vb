@@ -45,7 +45,7 @@ Partial Class frmMain
     ''' still compiles. lst is typed Object, so the target must cast it, and a wrong type fails only
     ''' at run time.
     ''' </summary>
-    Public Delegate Sub AddItem(lst As Object, fullName As String, company As String, jobtitle As String, businessPhone As String, businessPhax As String, homePhoneNum As String, homePhax As String, webEmail As String, webSite As String, imAddress As String, addressBusiness As String, homeAddress As String, othersAddress As String, proFile As String)
+    Public Delegate Sub AddItem(lst As Object, fullName As String, company As String, jobtitle As String, businessPhone As String, businessFax As String, homePhoneNum As String, homeFax As String, webEmail As String, webSite As String, imAddress As String, addressBusiness As String, homeAddress As String, othersAddress As String, proFile As String)
     ''' <summary>
     ''' Both parameters are Object, so a mismatched list or control shows up only as a cast failure
     ''' inside the target.

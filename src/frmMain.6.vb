@@ -6,7 +6,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' The progress target is typed Object, so the compiler will not check which control is passed.
     ''' </summary>
-    Public Delegate Sub updateProgres(ByVal progess As Object, ByVal i As Integer)
+    Public Delegate Sub updateProgres(ByVal progressBar As Object, ByVal i As Integer)
     Public Delegate Sub invokeTreeView(ByVal trView As TreeView, ByVal ctn As CTreeNode, ByVal mapi_folder As MAPIFolder, ByVal i As Integer)
     Public Delegate Sub profileName(ByVal lblObj As Object, ByVal name As String)
 End Class

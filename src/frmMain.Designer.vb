@@ -13,8 +13,8 @@ Partial Class frmMain
         Me.btnSelect = New System.Windows.Forms.Button()
         Me.btnPST = New System.Windows.Forms.Button()
         Me.TabPage4 = New System.Windows.Forms.TabPage()
-        Me.btnCanse = New System.Windows.Forms.Button()
-        Me.btnSve = New System.Windows.Forms.Button()
+        Me.btnCancel = New System.Windows.Forms.Button()
+        Me.btnSave = New System.Windows.Forms.Button()
         Me.chkHomeNum = New System.Windows.Forms.CheckBox()
         Me.chkBusinessNum = New System.Windows.Forms.CheckBox()
         Me.chkAllNum = New System.Windows.Forms.CheckBox()
@@ -25,7 +25,7 @@ Partial Class frmMain
         Me.Panel39 = New System.Windows.Forms.Panel()
         Me.Label24 = New System.Windows.Forms.Label()
         Me.panel2 = New System.Windows.Forms.Panel()
-        Me.lstConatactDetails = New System.Windows.Forms.ListView()
+        Me.lstContactDetails = New System.Windows.Forms.ListView()
         Me.ColumnHeader1 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.ColumnHeader2 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.ColumnHeader3 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
@@ -223,8 +223,8 @@ Partial Class frmMain
         '
         'TabPage4
         '
-        Me.TabPage4.Controls.Add(Me.btnCanse)
-        Me.TabPage4.Controls.Add(Me.btnSve)
+        Me.TabPage4.Controls.Add(Me.btnCancel)
+        Me.TabPage4.Controls.Add(Me.btnSave)
         Me.TabPage4.Controls.Add(Me.chkHomeNum)
         Me.TabPage4.Controls.Add(Me.chkBusinessNum)
         Me.TabPage4.Controls.Add(Me.chkAllNum)
@@ -238,25 +238,25 @@ Partial Class frmMain
         Me.TabPage4.Text = "Save Option"
         Me.TabPage4.UseVisualStyleBackColor = True
         '
-        'btnCanse
+        'btnCancel
         '
-        Me.btnCanse.Location = New System.Drawing.Point(311, 84)
-        Me.btnCanse.Margin = New System.Windows.Forms.Padding(4, 4, 4, 4)
-        Me.btnCanse.Name = "btnCanse"
-        Me.btnCanse.Size = New System.Drawing.Size(100, 28)
-        Me.btnCanse.TabIndex = 1
-        Me.btnCanse.Text = "Cancel"
-        Me.btnCanse.UseVisualStyleBackColor = True
+        Me.btnCancel.Location = New System.Drawing.Point(311, 84)
+        Me.btnCancel.Margin = New System.Windows.Forms.Padding(4, 4, 4, 4)
+        Me.btnCancel.Name = "btnCancel"
+        Me.btnCancel.Size = New System.Drawing.Size(100, 28)
+        Me.btnCancel.TabIndex = 1
+        Me.btnCancel.Text = "Cancel"
+        Me.btnCancel.UseVisualStyleBackColor = True
         '
-        'btnSve
+        'btnSave
         '
-        Me.btnSve.Location = New System.Drawing.Point(311, 53)
-        Me.btnSve.Margin = New System.Windows.Forms.Padding(4, 4, 4, 4)
-        Me.btnSve.Name = "btnSve"
-        Me.btnSve.Size = New System.Drawing.Size(100, 28)
-        Me.btnSve.TabIndex = 1
-        Me.btnSve.Text = "Save"
-        Me.btnSve.UseVisualStyleBackColor = True
+        Me.btnSave.Location = New System.Drawing.Point(311, 53)
+        Me.btnSave.Margin = New System.Windows.Forms.Padding(4, 4, 4, 4)
+        Me.btnSave.Name = "btnSave"
+        Me.btnSave.Size = New System.Drawing.Size(100, 28)
+        Me.btnSave.TabIndex = 1
+        Me.btnSave.Text = "Save"
+        Me.btnSave.UseVisualStyleBackColor = True
         '
         'chkHomeNum
         '
@@ -364,7 +364,7 @@ Partial Class frmMain
         '
         Me.panel2.Controls.Add(Me.Panel39)
         Me.panel2.Controls.Add(Me.Panel4)
-        Me.panel2.Controls.Add(Me.lstConatactDetails)
+        Me.panel2.Controls.Add(Me.lstContactDetails)
         Me.panel2.Dock = System.Windows.Forms.DockStyle.Fill
         Me.panel2.Location = New System.Drawing.Point(4, 4)
         Me.panel2.Margin = New System.Windows.Forms.Padding(4, 4, 4, 4)
@@ -372,19 +372,19 @@ Partial Class frmMain
         Me.panel2.Size = New System.Drawing.Size(714, 574)
         Me.panel2.TabIndex = 0
         '
-        'lstConatactDetails
+        'lstContactDetails
         '
-        Me.lstConatactDetails.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader2, Me.ColumnHeader3, Me.ColumnHeader4, Me.ColumnHeader5, Me.ColumnHeader6, Me.ColumnHeader7, Me.ColumnHeader8, Me.ColumnHeader9, Me.ColumnHeader10, Me.ColumnHeader11, Me.ColumnHeader12, Me.ColumnHeader13, Me.ColumnHeader14})
-        Me.lstConatactDetails.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.lstConatactDetails.FullRowSelect = True
-        Me.lstConatactDetails.GridLines = True
-        Me.lstConatactDetails.Location = New System.Drawing.Point(0, 0)
-        Me.lstConatactDetails.Margin = New System.Windows.Forms.Padding(4, 4, 4, 4)
-        Me.lstConatactDetails.Name = "lstConatactDetails"
-        Me.lstConatactDetails.Size = New System.Drawing.Size(714, 574)
-        Me.lstConatactDetails.TabIndex = 0
-        Me.lstConatactDetails.UseCompatibleStateImageBehavior = False
-        Me.lstConatactDetails.View = System.Windows.Forms.View.Details
+        Me.lstContactDetails.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader2, Me.ColumnHeader3, Me.ColumnHeader4, Me.ColumnHeader5, Me.ColumnHeader6, Me.ColumnHeader7, Me.ColumnHeader8, Me.ColumnHeader9, Me.ColumnHeader10, Me.ColumnHeader11, Me.ColumnHeader12, Me.ColumnHeader13, Me.ColumnHeader14})
+        Me.lstContactDetails.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.lstContactDetails.FullRowSelect = True
+        Me.lstContactDetails.GridLines = True
+        Me.lstContactDetails.Location = New System.Drawing.Point(0, 0)
+        Me.lstContactDetails.Margin = New System.Windows.Forms.Padding(4, 4, 4, 4)
+        Me.lstContactDetails.Name = "lstContactDetails"
+        Me.lstContactDetails.Size = New System.Drawing.Size(714, 574)
+        Me.lstContactDetails.TabIndex = 0
+        Me.lstContactDetails.UseCompatibleStateImageBehavior = False
+        Me.lstContactDetails.View = System.Windows.Forms.View.Details
         '
         'ColumnHeader1
         '

@@ -9,13 +9,13 @@ Partial Public Class frmMain
     ''' whatever was last assigned. Every string starts as Nothing, not as an empty string.
     ''' </summary>
     Dim fullName As String
-    Dim contacname As String
+    Dim contactName As String
     Dim company As String
     Dim jobTitle As String
     Dim businessPhone As String
-    Dim businessPhax As String
+    Dim businessFax As String
     Dim homePhoneNum As String
-    Dim homePhax As String
+    Dim homeFax As String
     Dim webEmail As String
     Dim webSite As String
     Dim webimAddress As String

@@ -14,7 +14,7 @@ Public Class ContactTests
     Sub StartExtract_FillsTickedFieldsAndSkipsItemsThatAreNotContacts()
         Using app As New App()
             app.Main.mnuAddFolder.PerformClick()
-            Dim list = app.Main.lstConatactDetails
+            Dim list = app.Main.lstContactDetails
             app.WaitFor(Function() list.Items.Count = App.Contacts + 2)
             Assert.Equal("Ann Lee|Acme Ltd|Nothing|020 7946 0001 | 020 7946 0002|None|01632 960001|Nothing|ann@example.com|www.example.com|Nothing|1 High Street, London|Nothing|Nothing|TestOutlook", app.Rows(list)(0))
             Assert.Equal("Bob Stone|None|Nothing|None|None|07700 900123|Nothing|bob@example.org | bob.stone@example.net|None|Nothing|None|Nothing|Nothing|TestOutlook", app.Rows(list)(1))
@@ -32,7 +32,7 @@ Public Class ContactTests
         Using app As New App()
             app.OnProgress = Sub(f) CType(f, frmProcessing).btnStop.PerformClick()
             app.Click("btnExtract")
-            Assert.InRange(app.Main.lstConatactDetails.Items.Count, 0, App.Contacts + 1)
+            Assert.InRange(app.Main.lstContactDetails.Items.Count, 0, App.Contacts + 1)
             Assert.Empty(app.Messages)
         End Using
     End Sub
@@ -46,14 +46,14 @@ Public Class ContactTests
             app.Answer(App.Reply(DialogResult.OK))
             app.Click("btnExtract")
             Assert.Equal({"You haven't check any item from check list"}, app.Messages)
-            Assert.Empty(app.Main.lstConatactDetails.Items)
+            Assert.Empty(app.Main.lstContactDetails.Items)
         End Using
     End Sub
 
     <Fact>
     Sub FieldCheckBoxes_ShowAndHideTheirColumns()
         Using app As New App()
-            Dim columns = app.Main.lstConatactDetails.Columns
+            Dim columns = app.Main.lstContactDetails.Columns
             app.Find(Of CheckBox)("chkCompany").Checked = False
             app.Find(Of CheckBox)("chkAllPhone").Checked = True
             Assert.Equal(0, columns(1).Width)

@@ -130,7 +130,7 @@ Public Class PstTests
     Sub RemoveSelectedAndEmptyList_OnBothLists_AndToolsMenuFollowsTheShownTab()
         Using app As New App()
             app.Click("btnExtract")
-            Dim contacts = app.Main.lstConatactDetails
+            Dim contacts = app.Main.lstContactDetails
             contacts.Items(0).Selected = True
             contacts.Items(1).Selected = True
             app.Main.mnuRemoveSelected.PerformClick()

@@ -15,7 +15,7 @@ Public Class SaveTests
                 app.Main.tlbSave.PerformClick()
                 app.Find(Of CheckBox)(opt).Checked = True
                 app.Answer(App.ChooseFile(CType(App.Field(app.Main, "save"), FileDialog), file))
-                app.Click("btnSve")
+                app.Click("btnSave")
                 saved.Add(IO.File.ReadAllLines(file))
             Next
             Assert.Equal(App.Contacts + 2, saved(0).Length)
@@ -36,17 +36,17 @@ Public Class SaveTests
             app.Main.tlbSave.PerformClick()
             app.Find(Of CheckBox)("chkBusinessNum").Checked = False
             app.Answer(App.Reply(DialogResult.OK))
-            app.Click("btnSve")
+            app.Click("btnSave")
             app.Find(Of CheckBox)("chkHomeNum").Checked = True
             app.Answer(App.Reply(DialogResult.Yes), Sub(f)
                                                          shown = f.Name
                                                          f.Close()
                                                      End Sub)
-            app.Click("btnSve")
-            Dim first = app.Main.lstConatactDetails.Items(0)
+            app.Click("btnSave")
+            Dim first = app.Main.lstContactDetails.Items(0)
             app.Answer(App.Reply(DialogResult.Yes), App.Reply(DialogResult.No))
             app.Click("btnExtract")
-            Assert.Same(first, app.Main.lstConatactDetails.Items(0))
+            Assert.Same(first, app.Main.lstContactDetails.Items(0))
             Assert.Equal({"Contact List is empty", "You Have Not Choose any option", "Please Activate to unlock Save Option." & vbCrLf & "Do you want to Activate it now ?", "Do You Want Save Extracted List", "Please Activate to unlock Save Option." & vbCrLf & "Do you want to Activate it now ?"}, app.Messages)
             Assert.Equal("BuyForm", shown)
             Assert.False(IsRegistered)

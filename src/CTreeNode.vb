@@ -4,7 +4,7 @@
 Public Class CTreeNode
     Inherits TreeNode
 
-    Sub d(ByVal entryID As String, ByVal name As String)
+    Sub SetFolder(ByVal entryID As String, ByVal name As String)
         Me.Name = entryID
         Me.Text = name
     End Sub

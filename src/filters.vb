@@ -32,28 +32,28 @@ Public Class filters
         FilterVariables.rem_startwith.Clear()
         FilterVariables.rem_stringwithin.Clear()
 
-        Dim removechar = {","c}
+        Dim separator = {","c}
         ' Spaces are stripped before splitting, so " 91, 44," becomes "91,44," and then "91" and
         ' "44". RemoveEmptyEntries drops the empty piece after a trailing or doubled comma, and an
         ' empty box gives an empty list. The stripped text is what the next Load shows.
         FilterVariables.rem_istartwith = rem_t_startwith.Text.Replace(" ", "")
-        FilterVariables.rem_startwith.AddRange(FilterVariables.rem_istartwith.Split(removechar, StringSplitOptions.RemoveEmptyEntries))
+        FilterVariables.rem_startwith.AddRange(FilterVariables.rem_istartwith.Split(separator, StringSplitOptions.RemoveEmptyEntries))
         FilterVariables.rem_iendwith = rem_t_endwith.Text.Replace(" ", "")
-        FilterVariables.rem_endwith.AddRange(FilterVariables.rem_iendwith.Split(removechar, StringSplitOptions.RemoveEmptyEntries))
+        FilterVariables.rem_endwith.AddRange(FilterVariables.rem_iendwith.Split(separator, StringSplitOptions.RemoveEmptyEntries))
         FilterVariables.rem_istringwithin = rem_t_numbercontains.Text.Replace(" ", "")
-        FilterVariables.rem_stringwithin.AddRange(FilterVariables.rem_istringwithin.Split(removechar, StringSplitOptions.RemoveEmptyEntries))
+        FilterVariables.rem_stringwithin.AddRange(FilterVariables.rem_istringwithin.Split(separator, StringSplitOptions.RemoveEmptyEntries))
         FilterVariables.rem_idigitcounts = rem_t_digitnumber.Text.Replace(" ", "")
         ' Digit counts are stored as strings and are not checked to be numeric.
-        FilterVariables.rem_digitcounts.AddRange(FilterVariables.rem_idigitcounts.Split(removechar, StringSplitOptions.RemoveEmptyEntries))
+        FilterVariables.rem_digitcounts.AddRange(FilterVariables.rem_idigitcounts.Split(separator, StringSplitOptions.RemoveEmptyEntries))
 
         FilterVariables.keep_istartwith = keep_t_startwith.Text.Replace(" ", "")
-        FilterVariables.keep_startwith.AddRange(FilterVariables.keep_istartwith.Split(removechar, StringSplitOptions.RemoveEmptyEntries))
+        FilterVariables.keep_startwith.AddRange(FilterVariables.keep_istartwith.Split(separator, StringSplitOptions.RemoveEmptyEntries))
         FilterVariables.keep_iendwith = keep_t_endwith.Text.Replace(" ", "")
-        FilterVariables.keep_endwith.AddRange(FilterVariables.keep_iendwith.Split(removechar, StringSplitOptions.RemoveEmptyEntries))
+        FilterVariables.keep_endwith.AddRange(FilterVariables.keep_iendwith.Split(separator, StringSplitOptions.RemoveEmptyEntries))
         FilterVariables.keep_istringwithin = keep_t_numbercontains.Text.Replace(" ", "")
-        FilterVariables.keep_stringwithin.AddRange(FilterVariables.keep_istringwithin.Split(removechar, StringSplitOptions.RemoveEmptyEntries))
+        FilterVariables.keep_stringwithin.AddRange(FilterVariables.keep_istringwithin.Split(separator, StringSplitOptions.RemoveEmptyEntries))
         FilterVariables.keep_idigitcounts = keep_t_digitnumber.Text.Replace(" ", "")
-        FilterVariables.keep_digitcounts.AddRange(FilterVariables.keep_idigitcounts.Split(removechar, StringSplitOptions.RemoveEmptyEntries))
+        FilterVariables.keep_digitcounts.AddRange(FilterVariables.keep_idigitcounts.Split(separator, StringSplitOptions.RemoveEmptyEntries))
 
         ' Set only after every list is filled.
         FilterVariables.FilterApply = True

@@ -62,7 +62,7 @@ Partial Public Class frmMain
             ' last selection.
             OpenFileDialog1.FileName = ""
             OpenFileDialog1.ShowDialog()
-            Dim temAdding As Integer = PSTFilesList.Count
+            Dim countBeforeAdding As Integer = PSTFilesList.Count
             ' Returns 0 on cancel and 1 otherwise, even if no file was added.
             If OpenFileDialog1.FileName = Nothing Or OpenFileDialog1.FileName = "" Then Return 0
             TabControl5.SelectedIndex = 1
@@ -76,7 +76,7 @@ Partial Public Class frmMain
 
                 ' The count before adding marks where this call's files begin. It is used to
                 ' detect new files and to remove only those.
-                temAdding = PSTFilesList.Count()
+                countBeforeAdding = PSTFilesList.Count()
                 Dim TempPSTfile As IO.FileInfo = Nothing
                 For Each pstFilePath As String In OpenFileDialog1.FileNames
                     Try
@@ -109,7 +109,7 @@ Partial Public Class frmMain
                         Continue For
                     End Try
                 Next
-                If temAdding < PSTFilesList.Count Then
+                If countBeforeAdding < PSTFilesList.Count Then
                     TreeView1.Nodes.Clear()
                     ' Earlier numbers are cleared so results from the new file set are not mixed
                     ' with old ones.
@@ -125,7 +125,7 @@ Partial Public Class frmMain
                     If MessageBox.Show("Do you want to add selected PST files parmanantly to MS Outlook ?", "Add Files Parmanantly", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                         ' Walks backwards so RemoveAt keeps the lower indexes valid. Only paths
                         ' added in this call are removed, and the stores stay in the session.
-                        For i As Integer = PSTFilesList.Count - 1 To temAdding Step -1
+                        For i As Integer = PSTFilesList.Count - 1 To countBeforeAdding Step -1
                             PSTFilesList.RemoveAt(i)
                         Next
                     End If
@@ -187,7 +187,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub chkLastName_CheckedChanged_1(sender As Object, e As EventArgs) Handles chkLastName.CheckedChanged
+    Private Sub chkLastName_CheckedChanged(sender As Object, e As EventArgs) Handles chkLastName.CheckedChanged
         If chkLastName.Checked = False Then
             chkFullName.Checked = False
 

@@ -84,7 +84,7 @@ Partial Public Class frmMain
                 Mapi_Folder = OutlookNameSpace.Folders.Item(i)
                 Try
                     ctn = New CTreeNode()
-                    ctn.d(Mapi_Folder.EntryID, Mapi_Folder.Name)
+                    ctn.SetFolder(Mapi_Folder.EntryID, Mapi_Folder.Name)
                     ctn.Checked = True
                     invokeTreeViews(TreeView1, ctn, Mapi_Folder, i)
 
@@ -123,22 +123,22 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub SearchFolders(ByVal fldr As Microsoft.Office.Interop.Outlook.MAPIFolder, ByVal tn As CTreeNode)
-        Dim fldrName As Microsoft.Office.Interop.Outlook.MAPIFolder
-        Dim tn2 As TreeNode
+        Dim childFolder As Microsoft.Office.Interop.Outlook.MAPIFolder
+        Dim childNode As TreeNode
         Try
             If fldr.Folders.Count > 0 Then
-                For Each fldrName In fldr.Folders
+                For Each childFolder In fldr.Folders
                     ctn = New CTreeNode()
-                    ctn.d(fldrName.EntryID, fldrName.Name)
+                    ctn.SetFolder(childFolder.EntryID, childFolder.Name)
                     ctn.Checked = True
                     tn.Nodes.Add(ctn)
                 Next
             End If
-            ' tn2.Name must hold an EntryID, because each folder is looked up again by it. A
+            ' childNode.Name must hold an EntryID, because each folder is looked up again by it. A
             ' folder that can't be looked up is skipped, and its siblings are still walked.
-            For Each tn2 In tn.Nodes
+            For Each childNode In tn.Nodes
                 Try
-                    SearchFolders(OutlookNameSpace.GetFolderFromID(tn2.Name), tn2)
+                    SearchFolders(OutlookNameSpace.GetFolderFromID(childNode.Name), childNode)
                 Catch ex As System.Exception
                 End Try
             Next
@@ -170,8 +170,8 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub tlbEmptyList_Click(sender As Object, e As EventArgs) Handles tlbEmptyList.Click
-        Dim drk As DialogResult = MessageBox.Show("Do you want to clear list?", "Clear", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
-        If drk = DialogResult.Yes Then
+        Dim answer As DialogResult = MessageBox.Show("Do you want to clear list?", "Clear", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+        If answer = DialogResult.Yes Then
             lstContactDetails.Items.Clear()
             lblCounter.Text = 0
         End If
@@ -186,7 +186,7 @@ Partial Public Class frmMain
             tabControl2.Enabled = True
         End If
     End Sub
-    Private Sub PSTStartEnabledTru()
+    Private Sub PSTScanEnded()
         TreeView1.Enabled = True
         btnStop.SendToBack()
     End Sub
@@ -201,7 +201,7 @@ Partial Public Class frmMain
         ' IsBusy is reset first. The controls are then re-enabled through Invoke, because this
         ' worker thread cannot touch them.
         IsBusy = False ' scanning all folders, so set to false once done
-        TreeView1.Invoke(New MethodInvoker(AddressOf PSTStartEnabledTru))
+        TreeView1.Invoke(New MethodInvoker(AddressOf PSTScanEnded))
     End Sub
 
     ' tn can contain a root TreeNode or a sub TreeNode

@@ -141,15 +141,15 @@ Partial Public Class frmMain
         AddItemlists(lstView, lst)
     End Sub
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmMain_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
     End Sub
 
     Public Sub loadProfile()
 
-        Dim x = New Thread(AddressOf waitForStartOutlook)
-        x.Start()
-        If x.IsAlive Then
+        Dim outlookThread = New Thread(AddressOf waitForStartOutlook)
+        outlookThread.Start()
+        If outlookThread.IsAlive Then
             Application.DoEvents()
         End If
     End Sub
@@ -298,7 +298,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub Form1_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmMain_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         Dim Answer As DialogResult = MessageBox.Show("Do You Want to quit", "Close", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         If Answer = DialogResult.No Then
             e.Cancel = True
@@ -612,16 +612,16 @@ Do you want to Activate it now ?", MsgBoxStyle.YesNo) Then
 
             NumberslistView.Items.Clear()
             Dim counter As Integer = 1
-            Dim myitems2 As New List(Of ListViewItem)
+            Dim myitems As New List(Of ListViewItem)
 
-            For Each min In keep
-                myitems2.Add(New ListViewItem(counter))
-                myitems2(counter - 1).SubItems.Add(min)
+            For Each keptNumber In keep
+                myitems.Add(New ListViewItem(counter))
+                myitems(counter - 1).SubItems.Add(keptNumber)
                 counter += 1
             Next
-            NumberslistView.Items.AddRange(myitems2.ToArray)
+            NumberslistView.Items.AddRange(myitems.ToArray)
             NumberslistView.Items(NumberslistView.Items.Count - 1).EnsureVisible()
-            myitems2 = Nothing
+            myitems = Nothing
         End If
 
         AfterFilterList = Nothing
@@ -639,27 +639,27 @@ Do you want to Activate it now ?", MsgBoxStyle.YesNo) Then
 
     Private Sub removeFilter()
 
-        Dim AfterFiltrList As New List(Of String)
+        Dim AfterFilterList As New List(Of String)
         If SearchDuplicates = False Then
-            AfterFiltrList.AddRange(UniquePSTNumbersList)
+            AfterFilterList.AddRange(UniquePSTNumbersList)
         Else
-            AfterFiltrList.AddRange(PSTNumbersList)
+            AfterFilterList.AddRange(PSTNumbersList)
         End If
 
         If NumberslistView.Items.Count > 0 Then
             NumberslistView.Items.Clear()
 
             Dim counter As Integer = 1
-            Dim myitems1 As New List(Of ListViewItem)
+            Dim myitems As New List(Of ListViewItem)
 
-            For Each min As String In AfterFiltrList
-                myitems1.Add(New ListViewItem(counter))
-                myitems1(counter - 1).SubItems.Add(min)
+            For Each number As String In AfterFilterList
+                myitems.Add(New ListViewItem(counter))
+                myitems(counter - 1).SubItems.Add(number)
                 counter += 1
             Next
-            NumberslistView.Items.AddRange(myitems1.ToArray)
+            NumberslistView.Items.AddRange(myitems.ToArray)
             NumberslistView.Items(NumberslistView.Items.Count - 1).EnsureVisible()
-            myitems1 = Nothing
+            myitems = Nothing
         End If
         btnRemoveFilter.Enabled = False
     End Sub

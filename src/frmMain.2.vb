@@ -588,8 +588,7 @@ Partial Public Class frmMain
     ''' </summary>
     Public Sub updateProgress(progressBar As Object, i As Integer)
         If progressBar.InvokeRequired Then
-            Dim updateProg As New updateProgres(AddressOf updateProgress)
-            Invoke(updateProg, New Object() {progressBar, i})
+            Invoke(New updateProgres(AddressOf updateProgress), New Object() {progressBar, i})
         Else
             progressBar.Value = i
         End If

@@ -7,8 +7,7 @@ Partial Public Class frmMain
     ''' </summary>
     Public Sub AddItemlists(ByVal lst As Object, ByVal list As Object)
         If lst.InvokeRequired Then
-            Dim i As New AddItemlist(AddressOf AddItemlists)
-            Invoke(i, New Object() {lst, list})
+            Invoke(New AddItemlist(AddressOf AddItemlists), New Object() {lst, list})
 
         Else
             lst.Items.AddRange(list.ToArray())
@@ -42,8 +41,7 @@ Partial Public Class frmMain
         ' Re-enters itself on the UI thread. The argument array must follow the AddItem delegate's
         ' parameter order.
         If lst.InvokeRequired Then
-            Dim i As New AddItem(AddressOf AddItems)
-            Invoke(i, New Object() {lst, fullName, company, jobtitle, businessPhone, businessFax, homePhoneNum, homeFax, webEmail, webSite, imAddress, addressBusiness,
+            Invoke(New AddItem(AddressOf AddItems), New Object() {lst, fullName, company, jobtitle, businessPhone, businessFax, homePhoneNum, homeFax, webEmail, webSite, imAddress, addressBusiness,
             homeAddress, othersAddress, proFile})
         Else
             Try
@@ -110,8 +108,7 @@ Partial Public Class frmMain
     ''' </summary>
     Sub invokeTreeViews(ByVal trView As TreeView, ByVal ctn As CTreeNode, ByVal mapi_folder As Microsoft.Office.Interop.Outlook.MAPIFolder, ByVal i As Integer)
         If trView.InvokeRequired Then
-            Dim d = New invokeTreeView(AddressOf invokeTreeViews)
-            Me.Invoke(d, New Object() {trView, ctn, mapi_folder, i})
+            Me.Invoke(New invokeTreeView(AddressOf invokeTreeViews), New Object() {trView, ctn, mapi_folder, i})
         Else
             trView.Nodes.Add(ctn)
 

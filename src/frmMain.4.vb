@@ -156,8 +156,7 @@ Partial Public Class frmMain
 
     Private Sub profileNames(lblObj As Object, name As String)
         If lblObj.InvokeRequired Then
-            Dim p As New profileName(AddressOf profileNames)
-            Me.Invoke(p, lblObj, name)
+            Me.Invoke(New profileName(AddressOf profileNames), lblObj, name)
         Else
             lblObj.Text = name
         End If

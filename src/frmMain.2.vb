@@ -16,8 +16,6 @@ Partial Public Class frmMain
         ILst = New List(Of ListViewItem)
     End Sub
 
-#Region "big code"
-
     Private Sub btnSelect_Click(sender As Object, e As EventArgs) Handles btnSelect.Click
         ' Any failure to start Outlook is swallowed, and the profile label keeps its previous
         ' text.
@@ -851,7 +849,5 @@ Partial Public Class frmMain
         End Try
 
     End Sub
-
-#End Region
 
 End Class

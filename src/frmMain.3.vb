@@ -151,11 +151,11 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub btnSve_Click(sender As Object, e As EventArgs) Handles btnSave.Click
+    Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
         saveMethod()
     End Sub
 
-    Private Sub btnCanse_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
+    Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
         Panel4.Visible = False
     End Sub
 
